@@ -15,7 +15,7 @@ Namespace My
         
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = Global.CTC_for_GRX___WSV3.My.Forms.Form1
+            Me.MainForm = Global.CTC_for_GRX___WSV3.My.Forms.MainMenu
         End Sub
     End Class
     
