@@ -1,0 +1,49 @@
+Imports System.Reflection
+
+''' <summary>
+''' Runs code that opens modal forms. A timer, which Mono still ticks inside a modal loop, records and
+''' closes each message box, and hands any other modal form (a file dialog) to the given answer.
+''' </summary>
+Module Ui
+    Function Modal(act As Action, Optional answer As Action(Of Form) = Nothing) As List(Of String)
+        Dim messages As New List(Of String)
+        Dim timer As New Timer With {.Interval = 200}
+        AddHandler timer.Tick,
+            Sub()
+                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    If Not f.Modal Then Continue For
+                    If f.GetType().Name = "MessageBoxForm" Then
+                        messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                        f.Close()
+                    ElseIf answer IsNot Nothing Then
+                        answer(f)
+                    End If
+                Next
+            End Sub
+        timer.Start()
+        Try
+            act()
+        Finally
+            timer.Dispose()
+        End Try
+        Return messages
+    End Function
+
+    ''' <summary>Answers Mono's save dialog with a file name and its Save button.</summary>
+    Function SaveAs(path As String) As Action(Of Form)
+        Return Sub(f)
+                   Dim all = Controls(f)
+                   all.OfType(Of ComboBox).First(Function(c) c.Visible AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                   all.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Save").PerformClick()
+               End Sub
+    End Function
+
+    Function Controls(parent As Control) As List(Of Control)
+        Dim all As New List(Of Control)
+        For Each c As Control In parent.Controls
+            all.Add(c)
+            all.AddRange(Controls(c))
+        Next
+        Return all
+    End Function
+End Module
