@@ -5,7 +5,7 @@ Public Class ProductValidator
     ' This class is designed to validate a product key and write a program
     ' authorization file for future runs.
     Dim MyDocuments As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments
-    Dim ProgramFolder As String = Path.Combine(MyDocuments, "BririNia\Color Table Creator\")
+    Dim ProgramFolder As String = New UserSettings().getProgramFolder()
     Dim ProgramServer As String
     Dim enteredUser As String = "NULL_EU"
     Dim enteredKey As String = "NULL_EK"
