@@ -576,12 +576,12 @@ Partial Class GRX_Color_Table_Builder
         'ImportedTableView
         '
         Me.ImportedTableView.AllowDrop = True
-        Me.ImportedTableView.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.ImportedTableView.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.ImportedTableView.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.SingleHorizontal
         Me.ImportedTableView.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
         Me.ImportedTableView.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.ImportedTableView.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn1, Me.DataGridViewTextBoxColumn2, Me.DataGridViewTextBoxColumn3, Me.DataGridViewTextBoxColumn4, Me.DataGridViewTextBoxColumn5, Me.DataGridViewTextBoxColumn6, Me.DataGridViewTextBoxColumn7, Me.DataGridViewTextBoxColumn8, Me.DataGridViewTextBoxColumn9})
+        Me.ImportedTableView.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.ImportedTableView.Location = New System.Drawing.Point(0, 85)
         Me.ImportedTableView.Name = "ImportedTableView"
         Me.ImportedTableView.RowHeadersWidth = 10
@@ -728,12 +728,12 @@ Partial Class GRX_Color_Table_Builder
         'ColorSchemeTable
         '
         Me.ColorSchemeTable.AllowDrop = True
-        Me.ColorSchemeTable.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.ColorSchemeTable.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.ColorSchemeTable.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.SingleHorizontal
         Me.ColorSchemeTable.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
         Me.ColorSchemeTable.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.ColorSchemeTable.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn10, Me.DataGridViewTextBoxColumn11, Me.DataGridViewTextBoxColumn12, Me.DataGridViewTextBoxColumn13, Me.DataGridViewTextBoxColumn14, Me.DataGridViewTextBoxColumn15, Me.DataGridViewTextBoxColumn16, Me.DataGridViewTextBoxColumn17, Me.DataGridViewTextBoxColumn18})
+        Me.ColorSchemeTable.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.ColorSchemeTable.Location = New System.Drawing.Point(6, 163)
         Me.ColorSchemeTable.Name = "ColorSchemeTable"
         Me.ColorSchemeTable.RowHeadersWidth = 10

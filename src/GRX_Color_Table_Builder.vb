@@ -687,6 +687,7 @@ Public Class GRX_Color_Table_Builder
     End Sub
 
     Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles Button1.Click
+        returnUnit()
         PalFile.Text = returnPalFile()
     End Sub
 
