@@ -15,7 +15,7 @@ Public Class WSV3_Color_Table_Builder
         Dim CS = R.Value & "," & G.Value & "," & B.Value & "," & A.Value
         Dim CS2 = R2.Value & "," & G2.Value & "," & B2.Value & "," & A2.Value
         Try
-            If Smoothing.Checked = True Then
+            If Smoothing.Checked = False Then
                 DataGridView1.Rows.Add(CS & "|" & Value.Value)
             Else
                 DataGridView1.Rows.Add(CS & ";" & CS2 & "|" & Value.Value & "|")
