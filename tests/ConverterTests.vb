@@ -1,26 +1,18 @@
 Public Class ConverterTests
-    Private Shared Function Temp(ext As String, ParamArray lines As String()) As String
-        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ext)
-        File.WriteAllLines(path, lines)
-        Return path
-    End Function
-
     Private Shared Function Lines(text As String) As String()
         Return text.Split({vbLf}, StringSplitOptions.None)
     End Function
 
     Private Shared Sub SavesWithoutByteOrderMark(c As Converter, save As Button, box As TextBoxBase, ext As String)
-        Dim path = Temp(ext)
-        File.Delete(path)
+        Dim path = TempFile(ext)
         Dim shown = Modal(Sub() save.PerformClick(), SaveAs(path))
         Assert.Equal("Color Palette saved to " & path, Assert.Single(shown))
-        Assert.Equal(New Text.UTF8Encoding(False).GetBytes(box.Text), File.ReadAllBytes(path))
-        File.Delete(path)
+        AssertWrittenWithoutBom(path, box.Text)
     End Sub
 
     <Fact>
     Sub PalToWspalImportsColorLinesAndSaves()
-        Dim path = Temp(".pal", "; header", "Product: BR", "Color: 10 0 255 0 0 0 255", "SolidColor:  20   255 0 0", "color4: 30 1 2 3 4", "RF: 1 2 3")
+        Dim path = TempFile(".pal", "; header", "Product: BR", "Color: 10 0 255 0 0 0 255", "SolidColor:  20   255 0 0", "color4: 30 1 2 3 4", "RF: 1 2 3")
         Dim c As New Converter()
         c.Show()
         c.palFilePath.Text = path
@@ -35,7 +27,7 @@ Public Class ConverterTests
 
     <Fact>
     Sub WspalToPalUsesProductUnitAndStepAndSaves()
-        Dim path = Temp(".wspal", "Radar", "10,20,30,40;50,60,70,80|5|", "90,100,110,120;90,100,110,120|15")
+        Dim path = TempFile(".wspal", "Radar", "10,20,30,40;50,60,70,80|5|", "90,100,110,120;90,100,110,120|15")
         Dim c As New Converter()
         c.Show()
         c.TabControl1.SelectedTab = c.TabPage2

@@ -5,9 +5,9 @@ Public Class GrxBuilderTests
         Return f
     End Function
 
-    Private Shared Function Press(f As GRX_Color_Table_Builder, page As TabPage, button As Button) As List(Of String)
+    Private Shared Function Press(f As GRX_Color_Table_Builder, page As TabPage, button As Button, Optional answer As Action(Of Form) = Nothing) As List(Of String)
         f.TabControl1.SelectedTab = page
-        Return Modal(Sub() button.PerformClick())
+        Return Modal(Sub() button.PerformClick(), answer)
     End Function
 
     Private Shared Sub AddLine(f As GRX_Color_Table_Builder, type As String, value As Integer, rgb As Integer(), Optional rgb2 As Integer() = Nothing)
@@ -91,9 +91,8 @@ Public Class GrxBuilderTests
 
     <Fact>
     Sub ImportFillsLabelsAndTablesAndGeneratesFromImport()
-        Dim path = IO.Path.GetTempFileName()
-        File.WriteAllText(path, String.Join(vbLf, "; comment", "Product: BR", "Units: dBZ", "Step: 5", "Offset: 2",
-            "Color: 10 0 255 0 ; green", "SolidColor:  20   255 0 0", "RF: 1 2 3"))
+        Dim path = TempFile(".pal", "; comment", "Product: BR", "Units: dBZ", "Step: 5", "Offset: 2",
+            "Color: 10 0 255 0 ; green", "SolidColor:  20   255 0 0", "RF: 1 2 3")
         Dim f = Builder()
         f.FilePath.Text = path
         Assert.Equal("Color Table successfully imported", Assert.Single(Press(f, f.ImportTable, f.Import)))
@@ -115,18 +114,16 @@ Public Class GrxBuilderTests
 
     <Fact>
     Sub PublishSavesGeneratedTextWithoutByteOrderMark()
-        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".pal")
+        Dim path = TempFile(".pal")
         Dim f = Builder()
         f.GRE.Checked = True
         f.Product.SelectedItem = "2mt"
         f.Unit.SelectedItem = "°C"
         Press(f, f.GenerateTable, f.Button1)
-        f.TabControl1.SelectedTab = f.GenerateTable
-        Dim shown = Modal(Sub() f.Button2.PerformClick(), SaveAs(path))
+        Dim shown = Press(f, f.GenerateTable, f.Button2, SaveAs(path))
         Assert.Equal("Color Palette saved to " & path, Assert.Single(shown))
-        Assert.Equal(New Text.UTF8Encoding(False).GetBytes(f.PalFile.Text), File.ReadAllBytes(path))
+        AssertWrittenWithoutBom(path, f.PalFile.Text)
         f.Close()
-        File.Delete(path)
     End Sub
 
     <Fact>

@@ -38,6 +38,19 @@ Module Ui
                End Sub
     End Function
 
+    ''' <summary>A new path in the temp folder; given lines, the file is written with them.</summary>
+    Function TempFile(ext As String, ParamArray lines As String()) As String
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ext)
+        If lines.Length > 0 Then File.WriteAllLines(path, lines)
+        Return path
+    End Function
+
+    ''' <summary>Checks that the file holds the text in UTF-8 without a byte-order mark, then removes it.</summary>
+    Sub AssertWrittenWithoutBom(path As String, text As String)
+        Assert.Equal(New Text.UTF8Encoding(False).GetBytes(text), File.ReadAllBytes(path))
+        File.Delete(path)
+    End Sub
+
     Function Controls(parent As Control) As List(Of Control)
         Dim all As New List(Of Control)
         For Each c As Control In parent.Controls

@@ -35,11 +35,10 @@ Public Class Wsv3BuilderTests
         Dim f = Builder()
         Dim preview = Finish(f)
         Assert.Equal({"Radar", "10,20,30,40|5 ", "200,20,30,40;50,60,70,80|15| "}, preview.PalFile.Text.Split({vbCrLf}, StringSplitOptions.None))
-        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".wspal")
+        Dim path = TempFile(".wspal")
         Assert.Empty(Modal(Sub() preview.Publish.PerformClick(), SaveAs(path)))
-        Assert.Equal(New Text.UTF8Encoding(False).GetBytes(preview.PalFile.Text), File.ReadAllBytes(path))
+        AssertWrittenWithoutBom(path, preview.PalFile.Text)
         preview.Close()
         f.Close()
-        File.Delete(path)
     End Sub
 End Class
