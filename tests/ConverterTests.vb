@@ -3,13 +3,6 @@ Public Class ConverterTests
         Return text.Split({vbLf}, StringSplitOptions.None)
     End Function
 
-    Private Shared Sub SavesWithoutByteOrderMark(c As Converter, save As Button, box As TextBoxBase, ext As String)
-        Dim path = TempFile(ext)
-        Dim shown = Modal(Sub() save.PerformClick(), SaveAs(path))
-        Assert.Equal("Color Palette saved to " & path, Assert.Single(shown))
-        AssertWrittenWithoutBom(path, box.Text)
-    End Sub
-
     <Fact>
     Sub PalToWspalImportsColorLinesAndSaves()
         Dim path = TempFile(".pal", "; header", "Product: BR", "Color: 10 0 255 0 0 0 255", "SolidColor:  20   255 0 0", "color4: 30 1 2 3 4", "RF: 1 2 3")
@@ -20,7 +13,7 @@ Public Class ConverterTests
         c.palImport.Enabled = True
         c.palImport.PerformClick()
         Assert.Equal({"Radar", "0,255,0,255;0,0,255,255|10|", "255,0,0,255;255,0,0,255|20", "1,2,3,4;1,2,3,4|30|", ""}, Lines(c.convertedWSPAL.Text))
-        SavesWithoutByteOrderMark(c, c.wspalSave, c.convertedWSPAL, ".wspal")
+        SavesWithoutByteOrderMark(c.wspalSave, c.convertedWSPAL, ".wspal")
         c.Close()
         File.Delete(path)
     End Sub
@@ -43,7 +36,7 @@ Public Class ConverterTests
         c.specifiedDecimals.Value = 2
         c.wspalImport.PerformClick()
         Assert.Equal({"Product: 2mt", "Units: °F", "Step: 5", "Offset: 32", "Scale: 1.8", "Decimals: 2"}, Lines(c.convertedPAL.Text).Skip(4).Take(6))
-        SavesWithoutByteOrderMark(c, c.palSave, c.convertedPAL, ".pal")
+        SavesWithoutByteOrderMark(c.palSave, c.convertedPAL, ".pal")
         c.Close()
         File.Delete(path)
     End Sub

@@ -5,9 +5,9 @@ Public Class GrxBuilderTests
         Return f
     End Function
 
-    Private Shared Function Press(f As GRX_Color_Table_Builder, page As TabPage, button As Button, Optional answer As Action(Of Form) = Nothing) As List(Of String)
+    Private Shared Function Press(f As GRX_Color_Table_Builder, page As TabPage, button As Button) As List(Of String)
         f.TabControl1.SelectedTab = page
-        Return Modal(Sub() button.PerformClick(), answer)
+        Return Modal(Sub() button.PerformClick())
     End Function
 
     Private Shared Sub AddLine(f As GRX_Color_Table_Builder, type As String, value As Integer, rgb As Integer(), Optional rgb2 As Integer() = Nothing)
@@ -114,15 +114,12 @@ Public Class GrxBuilderTests
 
     <Fact>
     Sub PublishSavesGeneratedTextWithoutByteOrderMark()
-        Dim path = TempFile(".pal")
         Dim f = Builder()
         f.GRE.Checked = True
         f.Product.SelectedItem = "2mt"
         f.Unit.SelectedItem = "°C"
         Press(f, f.GenerateTable, f.Button1)
-        Dim shown = Press(f, f.GenerateTable, f.Button2, SaveAs(path))
-        Assert.Equal("Color Palette saved to " & path, Assert.Single(shown))
-        AssertWrittenWithoutBom(path, f.PalFile.Text)
+        SavesWithoutByteOrderMark(f.Button2, f.PalFile, ".pal")
         f.Close()
     End Sub
 

@@ -51,6 +51,14 @@ Module Ui
         File.Delete(path)
     End Sub
 
+    ''' <summary>Saves through the button and Mono's save dialog, then checks the message and the file.</summary>
+    Sub SavesWithoutByteOrderMark(save As Button, box As TextBoxBase, ext As String)
+        Dim path = TempFile(ext)
+        Dim shown = Modal(Sub() save.PerformClick(), SaveAs(path))
+        Assert.Equal("Color Palette saved to " & path, Assert.Single(shown))
+        AssertWrittenWithoutBom(path, box.Text)
+    End Sub
+
     Function Controls(parent As Control) As List(Of Control)
         Dim all As New List(Of Control)
         For Each c As Control In parent.Controls
