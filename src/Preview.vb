@@ -13,6 +13,6 @@ Public Class Preview
     End Sub
 
     Private Sub Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.Click
-        End
+        Me.Close()
     End Sub
 End Class

@@ -38,7 +38,9 @@ Public Class Wsv3BuilderTests
         Dim path = TempFile(".wspal")
         Assert.Empty(Modal(Sub() preview.Publish.PerformClick(), SaveAs(path)))
         AssertWrittenWithoutBom(path, preview.PalFile.Text)
-        preview.Close()
+        preview.Cancel.PerformClick()
+        Assert.True(preview.IsDisposed)
+        Assert.False(f.IsDisposed)
         f.Close()
     End Sub
 End Class
