@@ -10,7 +10,7 @@ Namespace My
                 If _highDpiMode.HasValue Then
                     Return _highDpiMode.Value
                 End If
-                Return My.Application.HighDpiMode
+                Return System.Windows.Forms.Application.HighDpiMode
             End Get
             Set(ByVal value As System.Windows.Forms.HighDpiMode)
                 _highDpiMode = value
