@@ -110,13 +110,14 @@ Public Class WSV3_Color_Table_Builder
 
     Private Sub RGBA_timer_Tick(sender As Object, e As EventArgs) Handles RGBA_timer.Tick
         Try
-            Dim ScreenShot = MakeScreenShot()
-            Dim pos As Point = Cursor.Position
-            Dim PixelColor As Color = ScreenShot.GetPixel(pos.X, pos.Y)
-            ' Alpha is never sampled, so A keeps its value.
-            R.Value = PixelColor.R
-            G.Value = PixelColor.G
-            B.Value = PixelColor.B
+            Using ScreenShot = MakeScreenShot()
+                Dim pos As Point = Cursor.Position
+                Dim PixelColor As Color = ScreenShot.GetPixel(pos.X, pos.Y)
+                ' Alpha is never sampled, so A keeps its value.
+                R.Value = PixelColor.R
+                G.Value = PixelColor.G
+                B.Value = PixelColor.B
+            End Using
         Catch ex As Exception
             R.Value = 0
             G.Value = 0
@@ -126,12 +127,13 @@ Public Class WSV3_Color_Table_Builder
 
     Private Sub RGBA2_timer_Tick(sender As Object, e As EventArgs) Handles RGBA2_timer.Tick
         Try
-            Dim ScreenShot = MakeScreenShot()
-            Dim pos As Point = Cursor.Position
-            Dim PixelColor As Color = ScreenShot.GetPixel(pos.X, pos.Y)
-            R2.Value = PixelColor.R
-            G2.Value = PixelColor.G
-            B2.Value = PixelColor.B
+            Using ScreenShot = MakeScreenShot()
+                Dim pos As Point = Cursor.Position
+                Dim PixelColor As Color = ScreenShot.GetPixel(pos.X, pos.Y)
+                R2.Value = PixelColor.R
+                G2.Value = PixelColor.G
+                B2.Value = PixelColor.B
+            End Using
         Catch ex As Exception
             R2.Value = 0
             G2.Value = 0
