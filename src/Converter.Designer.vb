@@ -318,6 +318,7 @@ Partial Class Converter
         '
         'wspalImport
         '
+        Me.wspalImport.Enabled = False
         Me.wspalImport.Location = New System.Drawing.Point(386, 82)
         Me.wspalImport.Margin = New System.Windows.Forms.Padding(4)
         Me.wspalImport.Name = "wspalImport"

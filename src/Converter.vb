@@ -17,8 +17,8 @@ Public Class Converter
             ' example, "C:\x\radar.pal" gives a start of 5 and a length of 14 - 4 - 5 = 5, so the
             ' table name is "radar". It reads palFilePath.Text, so the line above must run first.
             wspalTableName.Text = OpenFileDialog1.FileName.Substring(palFilePath.Text.LastIndexOf("\") + 1, palFilePath.Text.Length - palFilePath.Text.LastIndexOf("\") - 5)
-            ' Import stays disabled until a file has been chosen here. The .wspal Import button on
-            ' the other tab has no such gate.
+            ' Import stays disabled until a file has been chosen here, as does the .wspal Import
+            ' button on the other tab.
             palImport.Enabled = True
         End If
     End Sub
@@ -37,6 +37,7 @@ Public Class Converter
         OpenFileDialog1.Filter = "WSV3 Color Palette Files|*.wspal"
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             wspathPath.Text = OpenFileDialog1.FileName
+            wspalImport.Enabled = True
         End If
     End Sub
 
@@ -64,7 +65,7 @@ Public Class Converter
 
     Private Sub palSave_Click(sender As Object, e As EventArgs) Handles palSave.Click
         Dim dialog As SaveFileDialog = New SaveFileDialog
-        dialog.DefaultExt = "C:\Program Files (x86)\GRLevelX\"
+        dialog.InitialDirectory = "C:\Program Files (x86)\GRLevelX\"
         dialog.DefaultExt = "*.pal"
         dialog.Filter = "Color Palette Files|*.pal"
         If dialog.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -80,7 +81,7 @@ Public Class Converter
 
     Private Sub wspalSave_Click(sender As Object, e As EventArgs) Handles wspalSave.Click
         Dim dialog As SaveFileDialog = New SaveFileDialog
-        dialog.DefaultExt = "C:\Program Files (x86)\TempoQuest\WSV3\palettes\"
+        dialog.InitialDirectory = "C:\Program Files (x86)\TempoQuest\WSV3\palettes\"
         dialog.DefaultExt = "*.wspal"
         dialog.Filter = "WSV3 Color Palette Files|*.wspal"
         If dialog.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -246,7 +247,7 @@ Public Class Converter
     ''' the factors of °F = °C × 1.8 + 32. K uses offset 273.
     ''' </summary>
     Private Sub specifiedUnit_SelectedIndexChanged(sender As Object, e As EventArgs) Handles specifiedUnit.SelectedIndexChanged
-        If specifiedProduct.SelectedItem = "BV" Or specifiedProduct.SelectedItem = "SRV" Or specifiedProduct.SelectedItem = "SW" Then
+        If specifiedProduct.SelectedItem = "BV" Or specifiedProduct.SelectedItem = "SRV" Or specifiedProduct.SelectedItem = "SW" Or specifiedProduct.SelectedItem = "10mw" Or specifiedProduct.SelectedItem = "300w" Or specifiedProduct.SelectedItem = "500w" Or specifiedProduct.SelectedItem = "700w" Or specifiedProduct.SelectedItem = "850w" Or specifiedProduct.SelectedItem = "ebwd" Then
             If specifiedUnit.SelectedItem = "M/S" Then
                 specifiedScale.Value = 1
                 specifiedOffset.Value = 0
@@ -263,7 +264,7 @@ Public Class Converter
         ElseIf specifiedProduct.SelectedItem = "CC" Then
             specifiedScale.Value = 100
             specifiedOffset.Value = 0
-        ElseIf specifiedProduct.SelectedItem = "DOD" Or specifiedProduct.SelectedItem = "DSD" Or specifiedProduct.SelectedItem = "OHP" Or specifiedProduct.SelectedItem = "STP" Or specifiedProduct.SelectedItem = "MEHS" Or specifiedProduct.SelectedItem = "snow3" Or specifiedProduct.SelectedItem = "snow6" Or specifiedProduct.SelectedItem = "snowd" Then
+        ElseIf specifiedProduct.SelectedItem = "DOD" Or specifiedProduct.SelectedItem = "DSD" Or specifiedProduct.SelectedItem = "OHP" Or specifiedProduct.SelectedItem = "STP" Or specifiedProduct.SelectedItem = "MEHS" Or specifiedProduct.SelectedItem = "mehs" Or specifiedProduct.SelectedItem = "snow3" Or specifiedProduct.SelectedItem = "snow6" Or specifiedProduct.SelectedItem = "snowd" Then
             If specifiedUnit.SelectedItem = "MM" Then
                 specifiedScale.Value = 1
                 specifiedOffset.Value = 0
@@ -296,10 +297,10 @@ Public Class Converter
                 specifiedScale.Value = 1
                 specifiedOffset.Value = 0
             ElseIf specifiedUnit.SelectedItem = "°/MI" Then
-                specifiedScale.Value = 0.621371
+                specifiedScale.Value = 1.609344
                 specifiedOffset.Value = 0
             ElseIf specifiedUnit.SelectedItem = "°/NM" Then
-                specifiedScale.Value = 0.02953
+                specifiedScale.Value = 1.852
                 specifiedOffset.Value = 0
             End If
         ElseIf specifiedProduct.SelectedItem = "mslp" Then
@@ -307,7 +308,7 @@ Public Class Converter
                 specifiedScale.Value = 1
                 specifiedOffset.Value = 0
             ElseIf specifiedUnit.SelectedItem = "in/Hg" Then
-                specifiedScale.Value = 3.28084
+                specifiedScale.Value = 0.02953
                 specifiedOffset.Value = 0
             End If
         ElseIf specifiedProduct.SelectedItem = "300h" Or specifiedProduct.SelectedItem = "500h" Or specifiedProduct.SelectedItem = "700h" Or specifiedProduct.SelectedItem = "850h" Or specifiedProduct.SelectedItem = "mllcl" Or specifiedProduct.SelectedItem = "mllfc" Then

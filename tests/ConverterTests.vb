@@ -24,7 +24,10 @@ Public Class ConverterTests
         Dim c As New Converter()
         c.Show()
         c.TabControl1.SelectedTab = c.TabPage2
+        c.wspalImport.PerformClick()
+        Assert.Equal("", c.convertedPAL.Text)
         c.wspathPath.Text = path
+        c.wspalImport.Enabled = True
         c.specifiedProduct.SelectedItem = "BV"
         c.specifiedUnit.SelectedItem = "KTS"
         c.wspalImport.PerformClick()
@@ -39,6 +42,22 @@ Public Class ConverterTests
         SavesWithoutByteOrderMark(c.palSave, c.convertedPAL, ".pal")
         c.Close()
         File.Delete(path)
+    End Sub
+
+    <Theory>
+    <InlineData("mslp", "in/Hg", 0.02953)>
+    <InlineData("KDP", "°/MI", 1.609344)>
+    <InlineData("KDP", "°/NM", 1.852)>
+    <InlineData("500w", "MPH", 2.23694)>
+    <InlineData("mehs", "IN", 0.0393701)>
+    Sub UnitSetsScale(product As String, unit As String, scale As Double)
+        Dim c As New Converter()
+        c.Show()
+        c.TabControl1.SelectedTab = c.TabPage2
+        c.specifiedProduct.SelectedItem = product
+        c.specifiedUnit.SelectedItem = unit
+        Assert.Equal(CDec(scale), c.specifiedScale.Value)
+        c.Close()
     End Sub
 
     <Fact>
