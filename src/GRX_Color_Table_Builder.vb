@@ -52,11 +52,11 @@ Public Class GRX_Color_Table_Builder
                     CStr(B2.Value)})
                 End If
 
+                ' The grid keeps a new-row placeholder last, so the row just added sits at RowCount -
+                ' 2. Cell 8 is the Table Preview column, and only the first color is shown there.
+                ColorSchemeTable.Rows(ColorSchemeTable.RowCount - 2).Cells(8).Style.BackColor = Color.FromArgb(Convert.ToInt32(R.Value), Convert.ToInt32(G.Value), Convert.ToInt32(B.Value))
             End If
 
-            ' The grid keeps a new-row placeholder last, so the row just added sits at RowCount -
-            ' 2. Cell 8 is the Table Preview column, and only the first color is shown there.
-            ColorSchemeTable.Rows(ColorSchemeTable.RowCount - 2).Cells(8).Style.BackColor = Color.FromArgb(Convert.ToInt32(R.Value), Convert.ToInt32(G.Value), Convert.ToInt32(B.Value))
             ColorSchemeTable.AutoResizeColumns()
         Catch ex As Exception
             MsgBox("ERROR: Unable to create line, required values missing. Please try again.")
@@ -158,13 +158,14 @@ Public Class GRX_Color_Table_Builder
     ''' </summary>
     Private Sub RGBA_timer_Tick(sender As Object, e As EventArgs) Handles RGBA_timer.Tick
         Try
-            Dim screen As Bitmap = MakeScreenShot()
-            Dim pointer As Point = Cursor.Position
-            Dim pixelColor As Color = screen.GetPixel(pointer.X, pointer.Y)
+            Using screen As Bitmap = MakeScreenShot()
+                Dim pointer As Point = Cursor.Position
+                Dim pixelColor As Color = screen.GetPixel(pointer.X, pointer.Y)
 
-            R.Value = pixelColor.R
-            G.Value = pixelColor.G
-            B.Value = pixelColor.B
+                R.Value = pixelColor.R
+                G.Value = pixelColor.G
+                B.Value = pixelColor.B
+            End Using
         Catch ex As Exception
             R.Value = 0
             G.Value = 0
@@ -177,13 +178,14 @@ Public Class GRX_Color_Table_Builder
     ''' </summary>
     Private Sub RGBA2_timer_Tick(sender As Object, e As EventArgs) Handles RGBA2_timer.Tick
         Try
-            Dim screen As Bitmap = MakeScreenShot()
-            Dim pointer As Point = Cursor.Position
-            Dim pixelColor As Color = screen.GetPixel(pointer.X, pointer.Y)
+            Using screen As Bitmap = MakeScreenShot()
+                Dim pointer As Point = Cursor.Position
+                Dim pixelColor As Color = screen.GetPixel(pointer.X, pointer.Y)
 
-            R2.Value = pixelColor.R
-            G2.Value = pixelColor.G
-            B2.Value = pixelColor.B
+                R2.Value = pixelColor.R
+                G2.Value = pixelColor.G
+                B2.Value = pixelColor.B
+            End Using
         Catch ex As Exception
             R2.Value = 0
             G2.Value = 0
@@ -201,12 +203,13 @@ Public Class GRX_Color_Table_Builder
     Public Sub returnUnit()
 
         Try
-            ' These products get Scale 1 and Offset 0 whatever the unit. A product or unit matched
-            ' by no branch leaves Scale and Offset from the previous call.
+            ' These products get Scale 1 and Offset 0 whatever the unit. A product matched by no
+            ' branch gets Scale 0 and Offset 0; a unit matched by no branch leaves Scale and Offset
+            ' from the previous call.
             If Product.SelectedItem = "BR" Or Product.SelectedItem = "ZDR" Or Product.SelectedItem = "VIL" Or Product.SelectedItem = "HCA" Or Product.SelectedItem = "VILD" Or Product.SelectedItem = "HCAS" Or Product.SelectedItem = "PHI" Or Product.SelectedItem = "POSH" Or Product.SelectedItem = "BR" Or Product.SelectedItem = "br" Or Product.SelectedItem = "zr" Or Product.SelectedItem = "ir" Or Product.SelectedItem = "ip" Or Product.SelectedItem = "ra" Or Product.SelectedItem = "sn" Or Product.SelectedItem = "IP" Or Product.SelectedItem = "RA" Or Product.SelectedItem = "SN" Then
                 Scale = 1
                 Offset = 0
-            ElseIf Product.SelectedItem = "BV" Or Product.SelectedItem = "SRV" Or Product.SelectedItem = "SW" Then
+            ElseIf Product.SelectedItem = "BV" Or Product.SelectedItem = "SRV" Or Product.SelectedItem = "SW" Or Product.SelectedItem = "10mw" Or Product.SelectedItem = "300w" Or Product.SelectedItem = "500w" Or Product.SelectedItem = "700w" Or Product.SelectedItem = "850w" Or Product.SelectedItem = "ebwd" Then
 
                 If Unit.SelectedItem = "M/S" Then
                     Scale = 1
@@ -225,7 +228,7 @@ Public Class GRX_Color_Table_Builder
             ElseIf Product.SelectedItem = "CC" Then
                 Scale = 100
                 Offset = 0
-            ElseIf Product.SelectedItem = "DOD" Or Product.SelectedItem = "DSD" Or Product.SelectedItem = "OHP" Or Product.SelectedItem = "STP" Or Product.SelectedItem = "MEHS" Or Product.SelectedItem = "snow3" Or Product.SelectedItem = "snow6" Or Product.SelectedItem = "snowd" Then
+            ElseIf Product.SelectedItem = "DOD" Or Product.SelectedItem = "DSD" Or Product.SelectedItem = "OHP" Or Product.SelectedItem = "STP" Or Product.SelectedItem = "MEHS" Or Product.SelectedItem = "mehs" Or Product.SelectedItem = "snow3" Or Product.SelectedItem = "snow6" Or Product.SelectedItem = "snowd" Then
 
                 If Unit.SelectedItem = "MM" Then
                     Scale = 1
@@ -262,10 +265,10 @@ Public Class GRX_Color_Table_Builder
                     Scale = 1
                     Offset = 0
                 ElseIf Unit.SelectedItem = "°/MI" Then
-                    Scale = 0.621371
+                    Scale = 1.609344
                     Offset = 0
                 ElseIf Unit.SelectedItem = "°/NM" Then
-                    Scale = 0.02953
+                    Scale = 1.852
                     Offset = 0
                 End If
             ElseIf Product.SelectedItem = "mslp" Then
@@ -273,7 +276,7 @@ Public Class GRX_Color_Table_Builder
                     Scale = 1
                     Offset = 0
                 ElseIf Unit.SelectedItem = "in/Hg" Then
-                    Scale = 3.28084
+                    Scale = 0.02953
                     Offset = 0
                 End If
             ElseIf Product.SelectedItem = "300h" Or Product.SelectedItem = "500h" Or Product.SelectedItem = "700h" Or Product.SelectedItem = "850h" Or Product.SelectedItem = "mllcl" Or Product.SelectedItem = "mllfc" Then
@@ -297,6 +300,9 @@ Public Class GRX_Color_Table_Builder
                     ' 20 °C + 273 gives 293 K.
                     Offset = 273
                 End If
+            Else
+                Scale = 0
+                Offset = 0
             End If
 
         Catch ex As Exception
@@ -460,14 +466,15 @@ Public Class GRX_Color_Table_Builder
         ImportedTableView.AutoResizeColumns()
         ColorSchemeTable.AutoResizeColumns()
         ' Count - 2 skips the new-row placeholder. Cells 2-4 hold the first RGB after the type and
-        ' value cells.
+        ' value cells. In ColorSchemeTable the imported rows follow any rows that were there before.
+        Dim firstImported As Integer = ColorSchemeTable.Rows.Count - ImportedTableView.Rows.Count
         For x = 0 To ImportedTableView.Rows.Count - 2
             Dim red As Integer = CInt(ImportedTableView.Rows(x).Cells(2).Value)
             Dim green As Integer = CInt(ImportedTableView.Rows(x).Cells(3).Value)
             Dim blue As Integer = CInt(ImportedTableView.Rows(x).Cells(4).Value)
 
             ImportedTableView.Rows(x).Cells(8).Style.BackColor = Color.FromArgb(red, green, blue)
-            ColorSchemeTable.Rows(x).Cells(8).Style.BackColor = Color.FromArgb(red, green, blue)
+            ColorSchemeTable.Rows(firstImported + x).Cells(8).Style.BackColor = Color.FromArgb(red, green, blue)
         Next
 
         MsgBox("Color Table successfully imported")
@@ -693,7 +700,7 @@ Public Class GRX_Color_Table_Builder
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Dim oSave As New SaveFileDialog
-        oSave.DefaultExt = "C:\Program Files (x86)\GRLevelX\"
+        oSave.InitialDirectory = "C:\Program Files (x86)\GRLevelX\"
         oSave.DefaultExt = "*.pal"
         oSave.Filter = "Color Palette Files|*.pal"
 

@@ -74,6 +74,11 @@ Public Class GrxBuilderTests
     <InlineData(False, "BV", "KTS", "Scale:       1.94384", "Offset:      0")>
     <InlineData(False, "DOD", "IN", "Scale:       0.0393701", "Offset:      0")>
     <InlineData(True, "2mt", "°F", "Scale:       1.8", "Offset:      32")>
+    <InlineData(True, "mslp", "in/Hg", "Scale:       0.02953", "Offset:      0")>
+    <InlineData(False, "KDP", "°/MI", "Scale:       1.609344", "Offset:      0")>
+    <InlineData(False, "KDP", "°/NM", "Scale:       1.852", "Offset:      0")>
+    <InlineData(True, "500w", "MPH", "Scale:       2.23694", "Offset:      0")>
+    <InlineData(True, "mehs", "IN", "Scale:       0.0393701", "Offset:      0")>
     Sub GenerateTableUsesUnitScaleAndOffset(earth As Boolean, product As String, unit As String, scale As String, offset As String)
         Dim f = Builder()
         If earth Then f.GRE.Checked = True Else f.GRL3.Checked = True
@@ -86,6 +91,20 @@ Public Class GrxBuilderTests
             "; Palette Tools - www.palette-tools.example/color-table-creator.html", "", "",
             "Product:     " & product, "Units:       " & unit, scale, offset, "Step:        1", "", "",
             "Color: 10 1 2 3 4 5 6 ", "SolidColor: 20 7 8 9    ", "", ""), f.PalFile.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub GenerateTableDropsScaleAndOffsetOfPreviousUnit()
+        Dim f = Builder()
+        f.GRE.Checked = True
+        f.Product.SelectedItem = "2mt"
+        f.Unit.SelectedItem = "°F"
+        Press(f, f.GenerateTable, f.Button1)
+        f.Product.SelectedItem = "mlcape"
+        f.Unit.SelectedItem = "J/kg"
+        Press(f, f.GenerateTable, f.Button1)
+        Assert.Contains(vbLf & "Units:       J/kg" & vbLf & "Offset:      0" & vbLf, f.PalFile.Text)
         f.Close()
     End Sub
 
