@@ -4,7 +4,7 @@ Imports System.IO
 ''' file, shows the converted text for editing, and saves it separately.
 ''' </summary>
 Public Class Converter
-    Private Sub palConverter_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub Converter_Load(sender As Object, e As EventArgs) Handles Me.Load
 
     End Sub
 

@@ -16,10 +16,7 @@ Public Class GRX_Color_Table_Builder
         RGBA2_preview.BackColor = Color.FromArgb(Convert.ToInt32(R2.Value), Convert.ToInt32(G2.Value), Convert.ToInt32(B2.Value))
     End Sub
 
-    ''' <summary>
-    ''' Handles the Add button. Button1.Click is handled by Button1_Click_1.
-    ''' </summary>
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Add.Click
+    Private Sub Add_Click(sender As Object, e As EventArgs) Handles Add.Click
         Try
 
             Dim rgbText As String = R.Value.ToString & " " & G.Value.ToString & " " & B.Value.ToString
@@ -65,7 +62,7 @@ Public Class GRX_Color_Table_Builder
     End Sub
     Event SortCompare As DataGridViewSortCompareEventHandler
 
-    Private Sub DataGridView1_SortCompare(sender As Object,
+    Private Sub ColorSchemeTable_SortCompare(sender As Object,
     e As DataGridViewSortCompareEventArgs) Handles ColorSchemeTable.SortCompare
 
         ' Try to sort based on the cells in the current column.
@@ -693,7 +690,7 @@ Public Class GRX_Color_Table_Builder
         End If
     End Sub
 
-    Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         returnUnit()
         PalFile.Text = returnPalFile()
     End Sub

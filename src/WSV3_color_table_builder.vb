@@ -10,7 +10,7 @@ Public Class WSV3_Color_Table_Builder
         RGBA2_preview.BackColor = Color.FromArgb(Convert.ToInt32(R2.Value), Convert.ToInt32(G2.Value), Convert.ToInt32(B2.Value))
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Add.Click
+    Private Sub Add_Click(sender As Object, e As EventArgs) Handles Add.Click
         'Add RGBA values to table.
         Dim CS = R.Value & "," & G.Value & "," & B.Value & "," & A.Value
         Dim CS2 = R2.Value & "," & G2.Value & "," & B2.Value & "," & A2.Value
@@ -154,7 +154,7 @@ Public Class WSV3_Color_Table_Builder
     End Sub
 
 
-    Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim myDialog As New ColorDialog()
 
         myDialog.Color = RGBA2_preview.BackColor

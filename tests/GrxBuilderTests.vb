@@ -147,7 +147,7 @@ Public Class GrxBuilderTests
         Dim f = Builder()
         f.ColorSchemeTable.Rows.Add({"Color:", "9", "5"})
         f.ColorSchemeTable.Rows.Add({"Color:", "10", "5"})
-        Dim handler = GetType(GRX_Color_Table_Builder).GetMethod("DataGridView1_SortCompare", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim handler = GetType(GRX_Color_Table_Builder).GetMethod("ColorSchemeTable_SortCompare", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Dim compare = Function(column As DataGridViewColumn, a As String, b As String)
                           Dim e As New DataGridViewSortCompareEventArgs(column, a, b, 0, 1)
                           handler.Invoke(f, {f.ColorSchemeTable, e})
