@@ -60,7 +60,6 @@ Public Class GRX_Color_Table_Builder
         End Try
 
     End Sub
-    Event SortCompare As DataGridViewSortCompareEventHandler
 
     Private Sub ColorSchemeTable_SortCompare(sender As Object,
     e As DataGridViewSortCompareEventArgs) Handles ColorSchemeTable.SortCompare
