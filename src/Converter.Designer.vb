@@ -48,7 +48,7 @@ Partial Class Converter
         Me.Label3 = New System.Windows.Forms.Label()
         Me.convertedPAL = New System.Windows.Forms.RichTextBox()
         Me.wspalImport = New System.Windows.Forms.Button()
-        Me.wspathPath = New System.Windows.Forms.TextBox()
+        Me.wspalFilePath = New System.Windows.Forms.TextBox()
         Me.wspalFileBrowse = New System.Windows.Forms.Button()
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
         Me.wspalSave = New System.Windows.Forms.Button()
@@ -149,7 +149,7 @@ Partial Class Converter
         Me.TabPage2.Controls.Add(Me.GroupBox1)
         Me.TabPage2.Controls.Add(Me.convertedPAL)
         Me.TabPage2.Controls.Add(Me.wspalImport)
-        Me.TabPage2.Controls.Add(Me.wspathPath)
+        Me.TabPage2.Controls.Add(Me.wspalFilePath)
         Me.TabPage2.Controls.Add(Me.wspalFileBrowse)
         Me.TabPage2.Location = New System.Drawing.Point(4, 25)
         Me.TabPage2.Name = "TabPage2"
@@ -327,12 +327,12 @@ Partial Class Converter
         Me.wspalImport.Text = "Import"
         Me.wspalImport.UseVisualStyleBackColor = True
         '
-        'wspathPath
+        'wspalFilePath
         '
-        Me.wspathPath.Location = New System.Drawing.Point(6, 10)
-        Me.wspathPath.Name = "wspathPath"
-        Me.wspathPath.Size = New System.Drawing.Size(373, 23)
-        Me.wspathPath.TabIndex = 38
+        Me.wspalFilePath.Location = New System.Drawing.Point(6, 10)
+        Me.wspalFilePath.Name = "wspalFilePath"
+        Me.wspalFilePath.Size = New System.Drawing.Size(373, 23)
+        Me.wspalFilePath.TabIndex = 38
         '
         'wspalFileBrowse
         '
@@ -410,7 +410,7 @@ Partial Class Converter
     Friend WithEvents Label3 As Label
     Friend WithEvents convertedPAL As RichTextBox
     Friend WithEvents wspalImport As Button
-    Friend WithEvents wspathPath As TextBox
+    Friend WithEvents wspalFilePath As TextBox
     Friend WithEvents wspalFileBrowse As Button
     Friend WithEvents OpenFileDialog1 As OpenFileDialog
     Friend WithEvents wspalSave As Button

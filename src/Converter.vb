@@ -36,13 +36,13 @@ Public Class Converter
         OpenFileDialog1.DefaultExt = "*.wspal"
         OpenFileDialog1.Filter = "WSV3 Color Palette Files|*.wspal"
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            wspathPath.Text = OpenFileDialog1.FileName
+            wspalFilePath.Text = OpenFileDialog1.FileName
             wspalImport.Enabled = True
         End If
     End Sub
 
     Private Sub wspalImport_Click(sender As Object, e As EventArgs) Handles wspalImport.Click
-        Dim inputWSPALLines() As String = parseFile(wspathPath.Text)
+        Dim inputWSPALLines() As String = parseFile(wspalFilePath.Text)
         Dim inputWSPAL As wspalFile = readWSPAL(inputWSPALLines)
         ' The step, offset, scale and decimals are read from the controls at import time. Changing
         ' them afterwards has no effect on the text shown until Import is pressed again.

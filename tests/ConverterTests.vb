@@ -26,7 +26,7 @@ Public Class ConverterTests
         c.TabControl1.SelectedTab = c.TabPage2
         c.wspalImport.PerformClick()
         Assert.Equal("", c.convertedPAL.Text)
-        c.wspathPath.Text = path
+        c.wspalFilePath.Text = path
         c.wspalImport.Enabled = True
         c.specifiedProduct.SelectedItem = "BV"
         c.specifiedUnit.SelectedItem = "KTS"
