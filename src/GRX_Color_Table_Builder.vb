@@ -700,8 +700,7 @@ Public Class GRX_Color_Table_Builder
         oSave.DefaultExt = "*.pal"
         oSave.Filter = "Color Palette Files|*.pal"
 
-        ' 1 is DialogResult.OK.
-        If oSave.ShowDialog = 1 Then
+        If oSave.ShowDialog = DialogResult.OK Then
 
             ' No byte-order mark, so the file begins with the palette text itself. "°" in unit
             ' names is written as two UTF-8 bytes.
