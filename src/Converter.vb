@@ -126,13 +126,13 @@ Public Class Converter
                 ' every solid line would be read as type 0. "color4:" does not contain "color:",
                 ' so it needs its own branch. Matching is case-insensitive, and lines that match
                 ' none of the three are dropped.
-                If palData(i).ToString.ToLower.Contains("color:") And Not palData(i).ToString.ToLower.Contains("solidcolor:") Then
+                If palData(i).ToLower.Contains("color:") And Not palData(i).ToLower.Contains("solidcolor:") Then
                     Dim thisLine As PaletteLine = New PaletteLine(palData(i), 0)
                     palFile.addLine(thisLine)
-                ElseIf palData(i).ToString.ToLower.Contains("solidcolor:") Then
+                ElseIf palData(i).ToLower.Contains("solidcolor:") Then
                     Dim thisLine As PaletteLine = New PaletteLine(palData(i), 1)
                     palFile.addLine(thisLine)
-                ElseIf palData(i).ToString.ToLower.Contains("color4:") Then
+                ElseIf palData(i).ToLower.Contains("color4:") Then
                     Dim thisLine As PaletteLine = New PaletteLine(palData(i), 2)
                     palFile.addLine(thisLine)
                 End If

@@ -51,41 +51,41 @@ Public Class UserSettings
                         If xReader.NodeType = XmlNodeType.Element Then
                             ' ReadInnerXml moves the reader past the element's end tag, so each later
                             ' check in this pass tests whichever node follows.
-                            If xReader.Name = "timeZone" Then timeZone = xReader.ReadInnerXml().ToString()
+                            If xReader.Name = "timeZone" Then timeZone = xReader.ReadInnerXml()
                             ' The text converts implicitly to Integer. Non-numeric text throws, and
                             ' the Catch below ends loading with later elements unread.
-                            If xReader.Name = "offset" Then utcOffset = xReader.ReadInnerXml().ToString()
+                            If xReader.Name = "offset" Then utcOffset = xReader.ReadInnerXml()
                             If xReader.Name = "dst" Then
                                 ' Only the exact text "True" sets the flag. "true", "1" or an empty
                                 ' element give False.
-                                If xReader.ReadInnerXml().ToString() = "True" Then
+                                If xReader.ReadInnerXml() = "True" Then
                                     dst = True
                                 Else
                                     dst = False
                                 End If
                             End If
-                            If xReader.Name = "timeFormat" Then timeFormat = xReader.ReadInnerXml().ToString()
-                            If xReader.Name = "lineColor" Then lineColor = xReader.ReadInnerXml().ToString()
-                            If xReader.Name = "lineWidth" Then lineWidth = xReader.ReadInnerXml().ToString()
-                            If xReader.Name = "pointOffset" Then pointOffset = xReader.ReadInnerXml().ToString()
-                            If xReader.Name = "textFont" Then textFont = xReader.ReadInnerXml().ToString()
+                            If xReader.Name = "timeFormat" Then timeFormat = xReader.ReadInnerXml()
+                            If xReader.Name = "lineColor" Then lineColor = xReader.ReadInnerXml()
+                            If xReader.Name = "lineWidth" Then lineWidth = xReader.ReadInnerXml()
+                            If xReader.Name = "pointOffset" Then pointOffset = xReader.ReadInnerXml()
+                            If xReader.Name = "textFont" Then textFont = xReader.ReadInnerXml()
                             ' Kept as text, so a non-numeric size does not fail here but in
                             ' getTextSize.
-                            If xReader.Name = "textSize" Then textSize = xReader.ReadInnerXml().ToString()
+                            If xReader.Name = "textSize" Then textSize = xReader.ReadInnerXml()
                             If xReader.Name = "startPosition" Then
-                                If xReader.ReadInnerXml().ToString() = "True" Then
+                                If xReader.ReadInnerXml() = "True" Then
                                     startCurrentPostion = True
                                 Else
                                     startCurrentPostion = False
                                 End If
                             End If
-                            If xReader.Name = "outputFormat" Then pathcastOutput = xReader.ReadInnerXml().ToString()
-                            If xReader.Name = "pathcastWindowColor" Then pathcastWindowColor = xReader.ReadInnerXml().ToString()
-                            If xReader.Name = "pathcastTextColor" Then pathcastTextColor = xReader.ReadInnerXml().ToString()
-                            If xReader.Name = "pathcastTextFont" Then pathcastTextFont = xReader.ReadInnerXml().ToString()
-                            If xReader.Name = "pathcastTextSize" Then pathcastTextSize = xReader.ReadInnerXml().ToString()
+                            If xReader.Name = "outputFormat" Then pathcastOutput = xReader.ReadInnerXml()
+                            If xReader.Name = "pathcastWindowColor" Then pathcastWindowColor = xReader.ReadInnerXml()
+                            If xReader.Name = "pathcastTextColor" Then pathcastTextColor = xReader.ReadInnerXml()
+                            If xReader.Name = "pathcastTextFont" Then pathcastTextFont = xReader.ReadInnerXml()
+                            If xReader.Name = "pathcastTextSize" Then pathcastTextSize = xReader.ReadInnerXml()
                             If xReader.Name = "groupPathcastByTime" Then
-                                If xReader.ReadInnerXml().ToString() = "True" Then
+                                If xReader.ReadInnerXml() = "True" Then
                                     groupByTime = True
                                 Else
                                     groupByTime = False

@@ -31,7 +31,7 @@ Public Class wspalFile
             'Title line
             .AppendLine(wspalTitle)
 
-            For i = 0 To paletteLines.Count - 1 Step 1
+            For i = 0 To paletteLines.Count - 1
                 If paletteLines(i).isGradient = True Then
                     'Gradient line: RGBA of line, RGBA of second line, colorValue, closing pipe
                     .AppendLine(paletteLines(i).getRGBA().Replace(" ", ",") & ";" & paletteLines(i).getRGBA2().Replace(" ", ",") & "|" & paletteLines(i).getDataValue & "|")
